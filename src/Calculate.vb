@@ -1,0 +1,59 @@
+Public Class Calculate
+    Function GetExtension(ByVal FileName As String)
+        Dim Ext, Full, CheckDot As String
+
+        ' Takes the last three characters, uppercased: for "a.gz" that is ".GZ", so the leading
+        ' dot is dropped to give "GZ".
+        Ext = Right(FileName.ToUpper, 3)
+        Full = Ext
+        CheckDot = Left(Full.ToUpper, 1)
+        If CheckDot = "." Then Ext = Right(FileName.ToUpper, 2)
+        Return Ext
+    End Function
+
+    Function GetNameWithoutExt(ByVal FileName As String)
+        Dim pos As Integer
+
+        pos = FileName.LastIndexOf("\")
+        Dim Name As String = FileName.Substring(pos + 1)
+        Dim Ext As String = FileName.Substring(FileName.LastIndexOf(".") + 1)
+
+        ' A three-letter extension strips four characters and anything else strips five:
+        ' "C:\x\game.cso" gives "game".
+        If Ext.Length = 3 Then Name = Name.Substring(0, Name.Length - 4) Else Name = Name.Substring(0, Name.Length - 5)
+
+        Return Name
+    End Function
+
+    Function GetFullName(ByVal FileName As String)
+        Dim pos As Integer
+
+        pos = FileName.LastIndexOf("\")
+        Dim Name As String = FileName.Substring(pos + 1)
+
+        Return Name
+    End Function
+
+    Function GetPath(ByVal FileName As String)
+        Dim pos As Integer
+        Dim Name As String
+
+        pos = FileName.LastIndexOf("\")
+        Name = FileName.Substring(0, pos)
+
+        Return Name
+    End Function
+
+    Function SearchExistsDir(ByVal Path As String)
+' Walks up one folder per pass; once no backslash remains, GetPath throws and the catch returns My
+' Documents.
+SearchFunction:
+        Try
+            If Not IO.Directory.Exists(Path) Then Path = GetPath(Path)
+            If Not IO.Directory.Exists(Path) Then GoTo SearchFunction
+        Catch ex As Exception
+            Path = My.Computer.FileSystem.SpecialDirectories.MyDocuments
+        End Try
+        Return Path
+    End Function
+End Class
