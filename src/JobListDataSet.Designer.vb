@@ -725,3 +725,52 @@ Public Class JobListDataSet
         End Property
     End Class
 End Class
+
+Namespace JobListDataSetTableAdapters
+    
+    '''<summary>
+    '''Fills and saves the JobList table of the job list data file.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true)>  _
+    Partial Public Class JobListTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private _adapter As OleDbDataAdapter
+        
+        Private _commandBuilder As OleDbCommandBuilder
+        
+        Private _clearBeforeFill As Boolean = true
+        
+        Private ReadOnly Property Adapter() As OleDbDataAdapter
+            Get
+                If (Me._adapter Is Nothing) Then
+                    Dim connection As OleDbConnection = New OleDbConnection(Global.ISO_Compressor.My.MySettings.Default.JobListConnectionString)
+                    Me._adapter = New OleDbDataAdapter("SELECT InputFile, OutputFile, Output, [Level], InputName, OutputName, Код, Status FROM JobList", connection)
+                    Me._commandBuilder = New OleDbCommandBuilder(Me._adapter)
+                End If
+                Return Me._adapter
+            End Get
+        End Property
+        
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        Public Overridable Function Fill(ByVal dataTable As JobListDataSet.JobListDataTable) As Integer
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Return Me.Adapter.Fill(dataTable)
+        End Function
+        
+        Public Overridable Function Update(ByVal dataTable As JobListDataSet.JobListDataTable) As Integer
+            Return Me.Adapter.Update(dataTable)
+        End Function
+    End Class
+End Namespace

@@ -15,7 +15,7 @@ Public Class Language
     ''' <summary>
     ''' Changes only this instance; nothing here writes the choice back to the registry.
     ''' </summary>
-    Public Property a() As String 'current language
+    Public Property SetLanguage() As String 'current language
         Get
             Return lang
         End Get

@@ -181,6 +181,11 @@ Partial Public Class MainForm
             JobP.Level = level
 
             JobListBindingSource.AddNew()
+            ' Mono's BindingSource leaves a new row pending and not current, and its grid lists a
+            ' committed row twice: the new row is made current, committed, and the grid rebuilt.
+            JobListBindingSource.Position = JobListBindingSource.Count - 1
+            JobListBindingSource.EndEdit()
+            JobListBindingSource.ResetBindings(False)
             CheckJobs()
         End If
     End Sub
