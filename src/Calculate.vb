@@ -14,7 +14,7 @@ Public Class Calculate
     Function GetNameWithoutExt(ByVal FileName As String)
         Dim pos As Integer
 
-        pos = FileName.LastIndexOf("\")
+        pos = FileName.LastIndexOfAny("\/".ToCharArray())
         Dim Name As String = FileName.Substring(pos + 1)
         Dim Ext As String = FileName.Substring(FileName.LastIndexOf(".") + 1)
 
@@ -28,7 +28,7 @@ Public Class Calculate
     Function GetFullName(ByVal FileName As String)
         Dim pos As Integer
 
-        pos = FileName.LastIndexOf("\")
+        pos = FileName.LastIndexOfAny("\/".ToCharArray())
         Dim Name As String = FileName.Substring(pos + 1)
 
         Return Name
@@ -38,15 +38,15 @@ Public Class Calculate
         Dim pos As Integer
         Dim Name As String
 
-        pos = FileName.LastIndexOf("\")
+        pos = FileName.LastIndexOfAny("\/".ToCharArray())
         Name = FileName.Substring(0, pos)
 
         Return Name
     End Function
 
     Function SearchExistsDir(ByVal Path As String)
-' Walks up one folder per pass; once no backslash remains, GetPath throws and the catch returns My
-' Documents.
+' Walks up one folder per pass; once no backslash or slash remains, GetPath throws and the catch
+' returns My Documents.
 SearchFunction:
         Try
             If Not IO.Directory.Exists(Path) Then Path = GetPath(Path)

@@ -30,4 +30,39 @@ Friend Module FormTesting
         Application.DoEvents()
         Return form
     End Function
+
+    ''' <summary>
+    ''' Runs action; each modal window that it opens is handed to answer, if given, and then closed.
+    ''' Returns the texts of those windows (a message box's message, else the window's title).
+    ''' </summary>
+    Friend Function RunAnsweringDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Using timer As New Timer With {.Interval = 100}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(f) f.Modal).ToList()
+                        Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                        texts.Add(If(message Is Nothing, dialog.Text, CStr(message.GetValue(dialog))))
+                        If answer IsNot Nothing Then answer(dialog)
+                        If Not dialog.IsDisposed AndAlso dialog.Visible Then dialog.Close()
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+
+    ''' <summary>Types a file name into an open file dialog and confirms it.</summary>
+    Friend Sub ChooseFile(ByVal dialog As FileDialog, ByVal fileName As String)
+        Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+        CType(field("fileNameComboBox"), ComboBox).Text = fileName
+        CType(field("openSaveButton"), Button).PerformClick()
+    End Sub
+
+    ''' <summary>The input names of the queued jobs, in order.</summary>
+    Friend Function InputNames(ByVal form As MainForm) As IEnumerable(Of String)
+        Return form.JobListDataSet.JobList.Cast(Of JobListDataSet.JobListRow)().Select(Function(r) r.InputName)
+    End Function
 End Module

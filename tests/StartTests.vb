@@ -9,6 +9,7 @@ Public Class StartTests
     Public Sub New()
         UseNewDataDirectory()
         Settings.SetString("Language", "English")
+        Settings.SetString("Format", "CSO")
     End Sub
 
     <Fact>
@@ -24,6 +25,20 @@ Public Class StartTests
             Assert.True(form.chbxDeleteSource.Checked)
             Assert.False(form.chbxCopyToPSP.Checked)
             Assert.False(form.btnStart.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASettingThatIsNoBooleanStopsTheLoadBeforeTheCommandLine()
+        Settings.SetString("DeleteSource", "maybe")
+        Settings.SetString("Language", "Russian")
+        Dim form As MainForm = Nothing
+        Dim texts = RunAnsweringDialogs(Sub() form = StartMainForm("/tmp/isos/one.iso"))
+        Settings.SetString("DeleteSource", "False")
+        Using form
+            Assert.Single(texts)
+            Assert.Equal(0, form.JobListBindingSource.Count)
+            Assert.Equal("File", form.mnFile.Text)
         End Using
     End Sub
 
