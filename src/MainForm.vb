@@ -198,7 +198,7 @@ Partial Public Class MainForm
     Public Sub StartProcessPipe(ByVal info As String, ByVal arg As String)
         ProcessPipe.StartInfo.WorkingDirectory = Application.StartupPath
         ProcessPipe.StartInfo.Arguments = arg
-        ProcessPipe.StartInfo.FileName = info
+        ProcessPipe.StartInfo.FileName = info.Trim(""""c)
 
         ProcessPipe.Start()
         ' The priority can only be set after Start, once the process exists.

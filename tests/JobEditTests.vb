@@ -135,7 +135,7 @@ Public Class JobEditTests
     <InlineData("/tmp/x/game.cso", "/tmp/x", "game.cso", "game", "CSO")>
     <InlineData("/tmp/x\game.tar.gz", "/tmp/x", "game.tar.gz", "game.t", "GZ")>
     Public Sub CalculateSplitsAPath(ByVal path As String, ByVal folder As String, ByVal name As String, ByVal bareName As String, ByVal extension As String)
-        Assert.Equal({folder, name, bareName, extension}, {Calc.GetPath(path), Calc.GetFullName(path), Calc.GetNameWithoutExt(path), Calc.GetExtension(path)})
+        Assert.Equal({folder, name, bareName, extension}, {CStr(Calc.GetPath(path)), CStr(Calc.GetFullName(path)), CStr(Calc.GetNameWithoutExt(path)), CStr(Calc.GetExtension(path))})
     End Sub
 
     <Fact>
