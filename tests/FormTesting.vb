@@ -32,20 +32,20 @@ Friend Module FormTesting
     End Function
 
     ''' <summary>
-    ''' Runs action; each modal window that it opens is handed to answer, if given, and then closed.
+    ''' Runs action; each modal window that it opens is handed to answer if given, else closed.
     ''' Returns the texts of those windows (a message box's message, else the window's title).
     ''' </summary>
     Friend Function RunAnsweringDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
-        Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim seen As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
         Using timer As New Timer With {.Interval = 100}
             AddHandler timer.Tick,
                 Sub()
-                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Except(before).Where(Function(f) f.Modal).ToList()
+                    For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Except(seen).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
+                        seen.Add(dialog)
                         Dim message As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                         texts.Add(If(message Is Nothing, dialog.Text, CStr(message.GetValue(dialog))))
-                        If answer IsNot Nothing Then answer(dialog)
-                        If Not dialog.IsDisposed AndAlso dialog.Visible Then dialog.Close()
+                        If answer IsNot Nothing Then answer(dialog) Else dialog.Close()
                     Next
                 End Sub
             timer.Start()
