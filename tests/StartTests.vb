@@ -50,6 +50,7 @@ Public Class StartTests
             form.mnLanguage.ShowDropDown()
             form.cbxLanguage.Focus()
             form.cbxLanguage.SelectedItem = "Russian"
+            form.mnSettings.HideDropDown()
             Assert.Equal("Файл", form.mnFile.Text)
             Assert.Equal("Удалить", form.mbtnDelete.Text)
             Assert.Equal("Копировать на PSP после сжатия", form.chbxCopyToPSP.Text)
