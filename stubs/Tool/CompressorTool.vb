@@ -26,19 +26,21 @@ Module CompressorTool
                 Return 2
         End Select
 
-        Dim input, output As String, level As Integer
+        Dim input, output As String, level As Integer, pack As Boolean
         If tool = "jiso" Then
             input = args(Array.IndexOf(args, "-i") + 1)
             output = args(Array.IndexOf(args, "-o") + 1)
-            If Array.IndexOf(args, "-c") >= 0 Then level = CInt(args(Array.IndexOf(args, "-l") + 1))
+            pack = Array.IndexOf(args, "-c") >= 0
+            If pack Then level = CInt(args(Array.IndexOf(args, "-l") + 1))
         Else
             input = args(args.Length - 2)
             output = args(args.Length - 1)
-            If tool = "ciso" Then level = CInt(args(0)) Else If args(0) <> "-d" Then level = CInt(args(0).Substring(2))
+            If tool = "ciso" Then level = CInt(args(0)) : pack = level > 0 Else pack = args(0) <> "-d"
+            If tool = "daxcr" AndAlso pack Then level = CInt(args(0).Substring(2))
         End If
 
         Using source As FileStream = File.OpenRead(input), target As FileStream = File.Create(output)
-            If level = 0 Then Decompress(source, target, magic) Else Compress(source, target, magic, blockSize, level)
+            If pack Then Compress(source, target, magic, blockSize, level) Else Decompress(source, target, magic)
         End Using
         Return 0
     End Function
@@ -62,7 +64,7 @@ Module CompressorTool
             index(i) = CUInt(target.Position)
             Dim length As Integer = ReadFully(source, block, blockSize)
             Dim packed As New MemoryStream()
-            Using deflate As New DeflateStream(packed, If(level < 5, CompressionLevel.Fastest, CompressionLevel.Optimal), True)
+            Using deflate As New DeflateStream(packed, If(level = 0, CompressionLevel.NoCompression, If(level < 5, CompressionLevel.Fastest, CompressionLevel.Optimal)), True)
                 deflate.Write(block, 0, length)
             End Using
             If packed.Length < length Then
