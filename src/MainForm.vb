@@ -396,7 +396,6 @@ Partial Public Class MainForm
 
     Private Sub DoWorkCompleteAction()
         JobListBindingSource.MoveFirst()
-        CheckJobs()
         ' After a stop, the row stays in the queue and no further job is started. The flag is
         ' cleared so the next Start behaves normally.
         If (Stopped) Then
@@ -405,6 +404,7 @@ Partial Public Class MainForm
             ProgressTimer.Stop()
             ProgressBar1.Value = 0
             ProgressBar1.RightToLeftLayout = False
+            CheckJobs()
         Else
             Dim row As JobListDataSet.JobListRow
             Dim drv As DataRowView = CType(JobListBindingSource.Current, DataRowView)
@@ -435,12 +435,14 @@ Partial Public Class MainForm
             ' time. It takes whichever row is current after the finished one is removed.
             If DataGridView1.RowCount > 0 Then
                 JobListBindingSource.EndEdit()
+                SetJobStatus("Encoding")
                 workerCompress.RunWorkerAsync()
             Else
                 btnStop.Enabled = False
                 ProgressTimer.Stop()
                 ProgressBar1.Value = 0
                 ProgressBar1.RightToLeftLayout = False
+                CheckJobs()
             End If
         End If
     End Sub
@@ -680,6 +682,17 @@ Partial Public Class MainForm
         If chbxCopyToPSP.Focused Then
             Settings.SetString("CopyToPSP", chbxCopyToPSP.Checked)
         End If
+    End Sub
+
+    Private Sub cbxLanguage_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxLanguage.DropDown
+        ' Under Mono a click gives the menu's box no focus, and the handler below acts only when it
+        ' has the focus.
+        cbxLanguage.Focus()
+    End Sub
+
+    Private Sub cbxLanguage_DropDownClosed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxLanguage.DropDownClosed
+        ' Mono does not hand the focus back when the list closes; the options' handlers need it.
+        Focus()
     End Sub
 
     Private Sub cbxLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxLanguage.SelectedIndexChanged

@@ -94,14 +94,21 @@ Public Class QueueTests
     End Sub
 
     <Fact>
-    Public Sub DeleteSourceRemovesTheInputAfterItsJob()
-        Dim iso As String = MakeImage("game.iso", 100000)
+    Public Sub TheNextJobRunsAsEncodingWithStartDisabledAndDeleteSourceRemovesEachInput()
+        Dim first As String = MakeImage("first.iso", 100000)
+        Dim second As String = MakeImage("second.iso", 100000)
         Using form As MainForm = StartMainForm()
+            Dim whileLastJob As String = Nothing
+            AddHandler form.workerCompress.DoWork,
+                Sub() whileLastJob = String.Join(" ", form.JobListBindingSource.Count, CType(form.JobListBindingSource(0), DataRowView)("Status"), form.btnStart.Enabled)
             form.chbxDeleteSource.Checked = True
-            form.AddFileAction(iso)
+            form.AddFileAction(first)
+            form.AddFileAction(second)
             RunQueue(form)
-            Assert.False(File.Exists(iso))
-            Assert.True(File.Exists(Path.Combine(Folder, "game.cso")))
+            Assert.Equal("1 Encoding False", whileLastJob)
+            Assert.False(form.btnStart.Enabled)
+            Assert.False(File.Exists(first) OrElse File.Exists(second))
+            Assert.True(File.Exists(Path.Combine(Folder, "first.cso")) AndAlso File.Exists(Path.Combine(Folder, "second.cso")))
         End Using
     End Sub
 

@@ -46,11 +46,15 @@ Public Class StartTests
     Public Sub ChoosingRussianChangesTheCaptionsAndIsSaved()
         Using form As MainForm = StartMainForm()
             Assert.Equal("File", form.mnFile.Text)
+            form.chbxCopyToPSP.Select()
             form.mnSettings.ShowDropDown()
             form.mnLanguage.ShowDropDown()
-            form.cbxLanguage.Focus()
+            form.cbxLanguage.DroppedDown = True
             form.cbxLanguage.SelectedItem = "Russian"
+            form.cbxLanguage.DroppedDown = False
             form.mnSettings.HideDropDown()
+            form.chbxCopyToPSP.Select()
+            Assert.True(form.chbxCopyToPSP.Focused)
             Assert.Equal("Файл", form.mnFile.Text)
             Assert.Equal("Удалить", form.mbtnDelete.Text)
             Assert.Equal("Копировать на PSP после сжатия", form.chbxCopyToPSP.Text)

@@ -37,8 +37,10 @@ Public Class PopupNotifier
             Return
         End If
         Hide()
-        window = New PopupWindow(Me)
+        ' A window that is shown disabled takes no focus from the main window.
+        window = New PopupWindow(Me) With {.Enabled = False}
         window.Show()
+        window.Enabled = True
     End Sub
 
     Public Sub Hide()
