@@ -252,6 +252,8 @@ Partial Public Class MainForm
         btnStop.Enabled = True
         cbxFormat.Enabled = False
         cbxLevel.Enabled = False
+        ' Mono keeps the focus in a disabled box, so the list takes it.
+        DataGridView1.Focus()
         ProgressTimer.Start()
 
         ' Processing starts with the first row. GetJob("start") in DoWorkAction reads whichever

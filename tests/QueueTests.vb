@@ -94,7 +94,7 @@ Public Class QueueTests
     End Sub
 
     <Fact>
-    Public Sub TheNextJobRunsAsEncodingWithStartDisabledAndDeleteSourceRemovesEachInput()
+    Public Sub TheNextJobRunsAsEncodingWithStartDisabledAndDeleteSourceRemovesEachInputAndTheChosenFormatStays()
         Dim first As String = MakeImage("first.iso", 100000)
         Dim second As String = MakeImage("second.iso", 100000)
         Using form As MainForm = StartMainForm()
@@ -104,11 +104,15 @@ Public Class QueueTests
             form.chbxDeleteSource.Checked = True
             form.AddFileAction(first)
             form.AddFileAction(second)
+            form.JobListBindingSource.Position = 0
+            form.cbxFormat.Focus()
+            form.cbxFormat.SelectedItem = "DAX"
             RunQueue(form)
             Assert.Equal("1 Encoding False", whileLastJob)
             Assert.False(form.btnStart.Enabled)
+            Assert.Equal("DAX", Settings.GetString("Format"))
             Assert.False(File.Exists(first) OrElse File.Exists(second))
-            Assert.True(File.Exists(Path.Combine(Folder, "first.cso")) AndAlso File.Exists(Path.Combine(Folder, "second.cso")))
+            Assert.True(File.Exists(Path.Combine(Folder, "first.dax")) AndAlso File.Exists(Path.Combine(Folder, "second.cso")))
         End Using
     End Sub
 
