@@ -18,9 +18,8 @@ Public Class Calculate
         Dim Name As String = FileName.Substring(pos + 1)
         Dim Ext As String = FileName.Substring(FileName.LastIndexOf(".") + 1)
 
-        ' A three-letter extension strips four characters and anything else strips five:
-        ' "C:\x\game.cso" gives "game".
-        If Ext.Length = 3 Then Name = Name.Substring(0, Name.Length - 4) Else Name = Name.Substring(0, Name.Length - 5)
+        ' The extension and its dot are stripped, whatever its length: "C:\x\game.cso" gives "game".
+        Name = Name.Substring(0, Name.Length - Ext.Length - 1)
 
         Return Name
     End Function

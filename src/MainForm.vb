@@ -34,11 +34,11 @@ Partial Public Class MainForm
                     NewPSPDirectory = PSPDirectory.Substring(PSPDirectory.LastIndexOf("\") + 1)
 
                     ' The folder name is upper-cased, prefixed with "__SCE__" and padded with
-                    ' underscores to 14 characters. For example, a 5-character name "ABCDE"
-                    ' becomes "__SCE__ABCDE_________". The "%" twin is renamed with the same
-                    ' suffix so the pair stays matched.
-                    System.IO.Directory.Move(PSPDirectory, PathPsp & "PSP\GAME\__SCE__" & NewPSPDirectory.ToString.ToUpper & Microsoft.VisualBasic.Left("______________", 14 - Microsoft.VisualBasic.Len(NewPSPDirectory)))
-                    System.IO.Directory.Move(PSPDirectory & "%", PathPsp & "PSP\GAME\%__SCE__" & NewPSPDirectory.ToString.ToUpper & Microsoft.VisualBasic.Left("______________", 14 - Microsoft.VisualBasic.Len(NewPSPDirectory)))
+                    ' underscores to 14 characters; a longer name gets none. For example, a
+                    ' 5-character name "ABCDE" becomes "__SCE__ABCDE_________". The "%" twin is
+                    ' renamed with the same suffix so the pair stays matched.
+                    System.IO.Directory.Move(PSPDirectory, PathPsp & "PSP\GAME\__SCE__" & NewPSPDirectory.ToString.ToUpper & Microsoft.VisualBasic.Left("______________", Math.Max(0, 14 - Microsoft.VisualBasic.Len(NewPSPDirectory))))
+                    System.IO.Directory.Move(PSPDirectory & "%", PathPsp & "PSP\GAME\%__SCE__" & NewPSPDirectory.ToString.ToUpper & Microsoft.VisualBasic.Left("______________", Math.Max(0, 14 - Microsoft.VisualBasic.Len(NewPSPDirectory))))
                     DirectoryCount += 1
                 End If
             Next
@@ -228,8 +228,9 @@ Partial Public Class MainForm
 
     Public Sub CheckJobs()
         If DataGridView1.RowCount > 0 Then
-            btnStart.Enabled = True
-            mnStart.Enabled = True
+            ' A job added during a run leaves Start off: the worker runs one job at a time.
+            btnStart.Enabled = Not workerCompress.IsBusy
+            mnStart.Enabled = Not workerCompress.IsBusy
             mbtnDelete.Enabled = True
             cbxLevel.Enabled = True
             cbxFormat.Enabled = True
@@ -256,10 +257,11 @@ Partial Public Class MainForm
         DataGridView1.Focus()
         ProgressTimer.Start()
 
-        ' Processing starts with the first row. GetJob("start") in DoWorkAction reads whichever
-        ' row is current.
+        ' Processing starts with the first row. GetJob("start") reads whichever row is current,
+        ' here on the form's thread, before the worker starts.
         JobListBindingSource.MoveFirst()
         SetJobStatus("Encoding")
+        GetJob("start")
 
         workerCompress.RunWorkerAsync()
     End Sub
@@ -345,7 +347,6 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub DoWorkAction()
-        GetJob("start")
         Dim TypeInput As String = Calc.GetExtension(Job.InputFile)
 
         ' Both the CSO compression branch and the CSO decompression branch call ciso.exe with the
@@ -391,7 +392,8 @@ Partial Public Class MainForm
                 End Try
             Else
                 PopupNotifier1.ContentText = Lang.ConnectPSP
-                PopupNotifier1.Popup()
+                ' This runs on the worker thread: the notice's window is made on the form's thread.
+                Invoke(New MethodInvoker(AddressOf PopupNotifier1.Popup))
             End If
         End If
     End Sub
@@ -422,9 +424,9 @@ Partial Public Class MainForm
 
             If chbxDeleteSource.Checked = True Then
                 Try
-                    ' The source goes to the Recycle Bin. Errors are swallowed so a failed delete
-                    ' does not halt the queue.
-                    My.Computer.FileSystem.DeleteFile(Job.InputFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                    ' The source goes to the Recycle Bin once the tool has written the output and
+                    ' exited cleanly. Errors are swallowed so a failed delete does not halt the queue.
+                    If IO.File.Exists(Job.OutputFile) And ProcessPipe.ExitCode = 0 Then My.Computer.FileSystem.DeleteFile(Job.InputFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                 Catch ex As Exception
                 End Try
             End If
@@ -438,6 +440,7 @@ Partial Public Class MainForm
             If DataGridView1.RowCount > 0 Then
                 JobListBindingSource.EndEdit()
                 SetJobStatus("Encoding")
+                GetJob("start")
                 workerCompress.RunWorkerAsync()
             Else
                 btnStop.Enabled = False
@@ -454,9 +457,10 @@ Partial Public Class MainForm
         If workerCompress.IsBusy Then
             ' DoWorkAction never reads CancellationPending, so this only sets the flag. The
             ' running tool is stopped by the kill loop below, which runs only after Stop was
-            ' pressed.
+            ' pressed or when the window closes during a job.
             workerCompress.CancelAsync()
-            If JobListBindingSource.Count > 0 And Not JobListBindingSource.Current Is Nothing Then
+            ' A second Stop before the worker completes finds the key cleared and the row reset.
+            If JobListBindingSource.Count > 0 And Not JobListBindingSource.Current Is Nothing And Job.Key <> "" Then
                 Dim row As JobListDataSet.JobListRow
                 JobListBindingSource.MoveFirst()
                 Dim drv As DataRowView = CType(JobListBindingSource.Current, DataRowView)
@@ -575,10 +579,11 @@ Partial Public Class MainForm
             MsgBox(String.Format("There was a problem saving data: {0}", ex.Message))
             My.Application.Log.WriteException(ex)
         End Try
-        ' The queue is written to the database before the running job is handled, so pending rows
-        ' survive a restart.
-        SaveData()
+        ' A running job is stopped as Stop does, its row back to "Waiting", before the queue is
+        ' written to the database, so pending rows survive a restart.
+        Stopped = workerCompress.IsBusy
         StopJob()
+        SaveData()
     End Sub
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

@@ -133,7 +133,7 @@ Public Class JobEditTests
     <Theory>
     <InlineData("C:\x\game.cso", "C:\x", "game.cso", "game", "CSO")>
     <InlineData("/tmp/x/game.cso", "/tmp/x", "game.cso", "game", "CSO")>
-    <InlineData("/tmp/x\game.tar.gz", "/tmp/x", "game.tar.gz", "game.t", "GZ")>
+    <InlineData("/tmp/x\game.tar.gz", "/tmp/x", "game.tar.gz", "game.tar", "GZ")>
     Public Sub CalculateSplitsAPath(ByVal path As String, ByVal folder As String, ByVal name As String, ByVal bareName As String, ByVal extension As String)
         Assert.Equal({folder, name, bareName, extension}, {CStr(Calc.GetPath(path)), CStr(Calc.GetFullName(path)), CStr(Calc.GetNameWithoutExt(path)), CStr(Calc.GetExtension(path))})
     End Sub

@@ -68,14 +68,15 @@ Public Class QueueTests
     End Sub
 
     <Fact>
-    Public Sub StopKillsTheToolDeletesItsOutputAndHaltsTheQueue()
+    Public Sub StopKillsTheToolDeletesItsOutputAndHaltsTheQueueAndAJobAddedMeanwhileLeavesStartOff()
         Dim big As String = MakeImage("big.iso", 100000000, random:=True)
         Using form As MainForm = StartMainForm()
             form.AddFileAction(big)
             form.AddFileAction(MakeImage("next.iso", 100000))
-            form.AddFileAction(MakeImage("last.iso", 100000))
             form.btnStart.PerformClick()
             RunUntil(Function() File.Exists(Path.Combine(Folder, "big.cso")))
+            form.AddFileAction(MakeImage("last.iso", 100000))
+            Assert.False(form.btnStart.Enabled OrElse form.mnStart.Enabled)
 
             form.JobListBindingSource.Position = 0
             form.DeleteSelectedJob()
@@ -83,6 +84,7 @@ Public Class QueueTests
             form.DeleteSelectedJob()
             Assert.Equal({"big.iso", "next.iso"}, InputNames(form))
 
+            form.btnStop.PerformClick()
             form.btnStop.PerformClick()
             RunUntil(Function() Not form.workerCompress.IsBusy AndAlso Not form.btnStop.Enabled)
             Assert.Empty(Process.GetProcessesByName("ciso"))
@@ -94,15 +96,20 @@ Public Class QueueTests
     End Sub
 
     <Fact>
-    Public Sub TheNextJobRunsAsEncodingWithStartDisabledAndDeleteSourceRemovesEachInputAndTheChosenFormatStays()
+    Public Sub TheNextJobRunsAsEncodingWithStartDisabledAndDeleteSourceRemovesOnlyConvertedInputsAndTheChosenFormatStays()
         Dim first As String = MakeImage("first.iso", 100000)
         Dim second As String = MakeImage("second.iso", 100000)
+        ' No tool takes a .bin, and the tool fails on a .cso that is no CSO image.
+        Dim unknown As String = MakeImage("other.bin", 1000)
+        Dim broken As String = MakeImage("broken.cso", 1000)
         Using form As MainForm = StartMainForm()
             Dim whileLastJob As String = Nothing
             AddHandler form.workerCompress.DoWork,
                 Sub() whileLastJob = String.Join(" ", form.JobListBindingSource.Count, CType(form.JobListBindingSource(0), DataRowView)("Status"), form.btnStart.Enabled)
             form.chbxDeleteSource.Checked = True
             form.AddFileAction(first)
+            form.AddFileAction(unknown)
+            form.AddFileAction(broken)
             form.AddFileAction(second)
             form.JobListBindingSource.Position = 0
             form.cbxFormat.Focus()
@@ -112,6 +119,7 @@ Public Class QueueTests
             Assert.False(form.btnStart.Enabled)
             Assert.Equal("DAX", Settings.GetString("Format"))
             Assert.False(File.Exists(first) OrElse File.Exists(second))
+            Assert.True(File.Exists(unknown) AndAlso File.Exists(broken))
             Assert.True(File.Exists(Path.Combine(Folder, "first.dax")) AndAlso File.Exists(Path.Combine(Folder, "second.cso")))
         End Using
     End Sub
@@ -120,11 +128,13 @@ Public Class QueueTests
     Public Sub WithoutAPspCopyAndRepairAskToPlugItIn()
         Using form As MainForm = StartMainForm()
             Dim afterWork As String = Nothing
-            AddHandler form.workerCompress.DoWork, Sub() afterWork = form.PopupNotifier1.ContentText
+            ' On the worker thread every window, the notice's too, belongs to another thread: the form's.
+            AddHandler form.workerCompress.DoWork,
+                Sub() afterWork = form.PopupNotifier1.ContentText & " " & Application.OpenForms.Cast(Of Form)().All(Function(window) window.InvokeRequired)
             form.chbxCopyToPSP.Checked = True
             form.AddFileAction(MakeImage("game.iso", 100000))
             RunQueue(form)
-            Assert.Equal("Please plug PSP first !", afterWork)
+            Assert.Equal("Please plug PSP first ! True", afterWork)
             Assert.True(File.Exists(Path.Combine(Folder, "game.cso")))
 
             form.mnRepair.PerformClick()

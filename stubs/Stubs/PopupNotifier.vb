@@ -2,7 +2,6 @@
 ' form sets and calls: Popup() shows a small borderless window with the title, text and image near
 ' the bottom right of the screen for a few seconds, a click on it raises Close, and Hide() closes it.
 Imports System.Drawing
-Imports System.Threading
 Imports System.Windows.Forms
 
 Public Class PopupNotifier
@@ -27,15 +26,9 @@ Public Class PopupNotifier
     ''' <summary>How long the window stays, in milliseconds.</summary>
     Private Const ShowTime As Integer = 3000
 
-    ' The thread that made the notifier owns its window; a call from another thread is posted to it.
-    Private ReadOnly owner As SynchronizationContext = SynchronizationContext.Current
     Private window As Form
 
     Public Sub Popup()
-        If owner IsNot Nothing AndAlso SynchronizationContext.Current IsNot owner Then
-            owner.Post(Sub(state) Popup(), Nothing)
-            Return
-        End If
         Hide()
         ' A window that is shown disabled takes no focus from the main window.
         window = New PopupWindow(Me) With {.Enabled = False}
