@@ -549,7 +549,7 @@ Partial Public Class MainForm
         System.Diagnostics.Process.Start(Application.StartupPath & "\docs\readme_dax.txt")
     End Sub
 
-    Private Sub mnForum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnSupportRU.Click
+    Private Sub mnSupportRU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnSupportRU.Click
         System.Diagnostics.Process.Start("http://www.prozzak.ru/forums/index.php?act=ST&f=16&t=28180&st=0#entry289446")
     End Sub
     Private Sub mnSupportEN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnSupportEN.Click
@@ -635,7 +635,7 @@ Partial Public Class MainForm
         End If
     End Sub
 
-    Private Sub cbxOutput_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxFormat.SelectedIndexChanged
+    Private Sub cbxFormat_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxFormat.SelectedIndexChanged
         ' The Focused check limits this to changes made by the user. Changes made by data binding
         ' or by SetFormatList are ignored.
         If cbxFormat.Focused Then
