@@ -21,7 +21,7 @@ Partial Public Class MainForm
         For Each dr As System.IO.DriveInfo In drives
             ' Only removable drives with a PSP\GAME folder qualify. If several match, the last one
             ' wins.
-            If dr.DriveType = "2" And IO.Directory.Exists(dr.Name & "PSP\GAME") Then PathPsp = dr.Name
+            If dr.DriveType = IO.DriveType.Removable And IO.Directory.Exists(dr.Name & "PSP\GAME") Then PathPsp = dr.Name
         Next
 
         If PathPsp <> "" Then
@@ -126,7 +126,7 @@ Partial Public Class MainForm
                 Format = "CSO"
             End If
 
-            level = "9"
+            level = 9
 
             If chbxSpaceToDash.Checked = True Then
                 ' Spaces and dots become underscores, and "EUR", "USA" and brackets are removed.
@@ -141,7 +141,7 @@ Partial Public Class MainForm
         Else
             ' Non-ISO input is always decompressed to ISO, and its level is set to 0.
             Format = "ISO"
-            level = "0"
+            level = 0
 
             Dim InputName As String = inputpath.Substring(inputpath.LastIndexOf("\") + 1)
             Dim Type As String = Microsoft.VisualBasic.Right(InputName.ToUpper, 8)
@@ -379,7 +379,7 @@ Partial Public Class MainForm
             drives = System.IO.DriveInfo.GetDrives()
 
             For Each dr As System.IO.DriveInfo In drives
-                If dr.DriveType = "2" And IO.Directory.Exists(dr.Name & "PSP\GAME") Then PathPsp = dr.Name
+                If dr.DriveType = IO.DriveType.Removable And IO.Directory.Exists(dr.Name & "PSP\GAME") Then PathPsp = dr.Name
             Next
             If PathPsp <> "" Then
 
@@ -623,13 +623,13 @@ Partial Public Class MainForm
     ''' </summary>
     Private Sub ProgressTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProgressTimer.Tick
         ProgressBar1.Value += 1
-        If ProgressBar1.RightToLeftLayout = False And ProgressBar1.Value.ToString = 100 Then
+        If ProgressBar1.RightToLeftLayout = False And ProgressBar1.Value = 100 Then
             ProgressBar1.RightToLeftLayout = True
             ProgressBar1.Value = 0
         End If
         ' This cannot fire on the same tick as the block above, because that block resets Value to
         ' 0.
-        If ProgressBar1.RightToLeftLayout = True And ProgressBar1.Value.ToString = 100 Then
+        If ProgressBar1.RightToLeftLayout = True And ProgressBar1.Value = 100 Then
             ProgressBar1.RightToLeftLayout = False
             ProgressBar1.Value = 0
         End If
