@@ -1,12 +1,11 @@
 Public Class Calculate
     Function GetExtension(ByVal FileName As String)
-        Dim Ext, Full, CheckDot As String
+        Dim Ext, CheckDot As String
 
         ' Takes the last three characters, uppercased: for "a.gz" that is ".GZ", so the leading
         ' dot is dropped to give "GZ".
         Ext = Right(FileName.ToUpper, 3)
-        Full = Ext
-        CheckDot = Left(Full.ToUpper, 1)
+        CheckDot = Left(Ext, 1)
         If CheckDot = "." Then Ext = Right(FileName.ToUpper, 2)
         Return Ext
     End Function

@@ -37,8 +37,8 @@ Partial Public Class MainForm
                     ' underscores to 14 characters; a longer name gets none. For example, a
                     ' 5-character name "ABCDE" becomes "__SCE__ABCDE_________". The "%" twin is
                     ' renamed with the same suffix so the pair stays matched.
-                    System.IO.Directory.Move(PSPDirectory, PathPsp & "PSP\GAME\__SCE__" & NewPSPDirectory.ToString.ToUpper & Microsoft.VisualBasic.Left("______________", Math.Max(0, 14 - Microsoft.VisualBasic.Len(NewPSPDirectory))))
-                    System.IO.Directory.Move(PSPDirectory & "%", PathPsp & "PSP\GAME\%__SCE__" & NewPSPDirectory.ToString.ToUpper & Microsoft.VisualBasic.Left("______________", Math.Max(0, 14 - Microsoft.VisualBasic.Len(NewPSPDirectory))))
+                    System.IO.Directory.Move(PSPDirectory, PathPsp & "PSP\GAME\__SCE__" & NewPSPDirectory.ToUpper & Microsoft.VisualBasic.Left("______________", Math.Max(0, 14 - Microsoft.VisualBasic.Len(NewPSPDirectory))))
+                    System.IO.Directory.Move(PSPDirectory & "%", PathPsp & "PSP\GAME\%__SCE__" & NewPSPDirectory.ToUpper & Microsoft.VisualBasic.Left("______________", Math.Max(0, 14 - Microsoft.VisualBasic.Len(NewPSPDirectory))))
                     DirectoryCount += 1
                 End If
             Next
@@ -53,10 +53,8 @@ Partial Public Class MainForm
 
     Public Sub SaveAction()
         Dim row As JobListDataSet.JobListRow
-        Dim dgCiso As SaveFileDialog
         Dim OriginalOutFile As String
         Try
-            dgCiso = SaveFileDialog1
             OriginalOutFile = ""
 
             Me.JobListBindingSource.EndEdit()
@@ -64,15 +62,14 @@ Partial Public Class MainForm
             row = DirectCast(drv.Row, JobListDataSet.JobListRow)
             OriginalOutFile = row.OutputFile
             ' For example, with CSO selected the filter is "CSO files|*.cso".
-            dgCiso.Filter = cbxFormat.Text & " files|*." & cbxFormat.Text.ToLower
-            dgCiso.Title = Lang.SelectNewFileName()
-            dgCiso.FileName = OriginalOutFile
+            SaveFileDialog1.Filter = cbxFormat.Text & " files|*." & cbxFormat.Text.ToLower
+            SaveFileDialog1.Title = Lang.SelectNewFileName()
+            SaveFileDialog1.FileName = OriginalOutFile
 
-            If dgCiso.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                row.OutputFile = dgCiso.FileName
-                row.OutputName = Calc.GetFullName(dgCiso.FileName)
+            If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                row.OutputFile = SaveFileDialog1.FileName
+                row.OutputName = Calc.GetFullName(SaveFileDialog1.FileName)
             End If
-            dgCiso = Nothing
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
@@ -431,7 +428,6 @@ Partial Public Class MainForm
                 End Try
             End If
 
-            Dim Format As String = Calc.GetExtension(Job.OutputFile)
             PopupNotifier1.ContentText = Calc.GetFullName(Job.OutputFile) & " " & Lang.Done
 
             PopupNotifier1.Popup()
@@ -589,8 +585,7 @@ Partial Public Class MainForm
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             jobsDataTable = Me.JobListDataSet.JobList
-            If (LoadData() = 0) Then
-            End If
+            LoadData()
             SetColumnsWidth()
             Text = "ISO Compressor " & My.Application.Info.Version.ToString
             ' A stored value that cannot be converted to Boolean throws here. The Catch then skips
@@ -717,8 +712,6 @@ Partial Public Class MainForm
         If workerCompress.IsBusy Then
             drv = CType(JobListBindingSource.Current, DataRowView)
             row = DirectCast(drv.Row, JobListDataSet.JobListRow)
-            Dim currenDataGridRow As String
-            currenDataGridRow = row.Status & row.InputName
             If row.Status = "Encoding" Then
                 cbxFormat.Enabled = False
                 cbxLevel.Enabled = False
