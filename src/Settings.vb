@@ -2,9 +2,9 @@ Imports Microsoft.Win32
 
 Public Class Settings
     Sub SetString(ByVal Key As String, ByVal Value As String)
-        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\Soldavia\\ISO Compressor", True)
+        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Soldavia\ISO Compressor", True)
         If UserSoft Is Nothing Then
-            UserSoft = Registry.CurrentUser.CreateSubKey("Software\\Soldavia\\ISO Compressor")
+            UserSoft = Registry.CurrentUser.CreateSubKey("Software\Soldavia\ISO Compressor")
         End If
         If Not UserSoft Is Nothing Then
             UserSoft.SetValue(Key, Value, RegistryValueKind.String)
@@ -13,9 +13,9 @@ Public Class Settings
     End Sub
 
     Sub SetBoolean(ByVal Key As String, ByVal Value As Boolean)
-        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\Soldavia\\ISO Compressor", True)
+        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Soldavia\ISO Compressor", True)
         If UserSoft Is Nothing Then
-            UserSoft = Registry.CurrentUser.CreateSubKey("Software\\Soldavia\\ISO Compressor")
+            UserSoft = Registry.CurrentUser.CreateSubKey("Software\Soldavia\ISO Compressor")
         End If
         If Not UserSoft Is Nothing Then
             ' Stored as the text "True" or "False", which GetBoolean converts back.
@@ -27,10 +27,10 @@ Public Class Settings
     Function GetString(ByVal Key As String)
         Dim Result As String = ""
         ' Opened writable and created if missing, so even a read creates the key.
-        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\Soldavia\\ISO Compressor", True)
+        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Soldavia\ISO Compressor", True)
 
         If UserSoft Is Nothing Then
-            UserSoft = Registry.CurrentUser.CreateSubKey("Software\\Soldavia\\ISO Compressor")
+            UserSoft = Registry.CurrentUser.CreateSubKey("Software\Soldavia\ISO Compressor")
         End If
 
         If Not UserSoft Is Nothing Then
@@ -47,10 +47,10 @@ Public Class Settings
 
     Function GetBoolean(ByVal Key As String)
         Dim Result As Boolean
-        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\\Soldavia\\ISO Compressor", True)
+        Dim UserSoft As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\Soldavia\ISO Compressor", True)
 
         If UserSoft Is Nothing Then
-            UserSoft = Registry.CurrentUser.CreateSubKey("Software\\Soldavia\\ISO Compressor")
+            UserSoft = Registry.CurrentUser.CreateSubKey("Software\Soldavia\ISO Compressor")
         End If
         Dim s As String = ""
         If Not UserSoft Is Nothing Then

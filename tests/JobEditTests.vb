@@ -37,7 +37,7 @@ Public Class JobEditTests
             Assert.Equal(separator & "\My Game.cso", Row(form, 1).OutputFile)
             Assert.Equal("CSO", Row(form, 1).Output)
 
-            Registry.CurrentUser.OpenSubKey("Software\\Soldavia\\ISO Compressor", True).DeleteValue("Format")
+            Registry.CurrentUser.OpenSubKey("Software\Soldavia\ISO Compressor", True).DeleteValue("Format")
             form.AddFileAction(folder & "third.iso")
             Assert.Equal("CSO", Row(form, 2).Output)
             Assert.Equal(3, form.DataGridView1.RowCount)
