@@ -1,6 +1,3 @@
-Imports System.IO.Path
-
-
 Partial Public Class MainForm
 
     Dim Job As Job
